@@ -1,0 +1,61 @@
+Module Module1
+    ''' <summary>
+    ''' соединение с базой вариантов, лежащей в папке программы
+    ''' </summary>
+    Public conn As New OleDb.OleDbConnection("Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & Application.StartupPath & "\base.db")
+    ''' <summary>
+    ''' номер варианта, выбранного в меню
+    ''' </summary>
+    Public glovar As Integer
+
+    Private Declare Function BASS_Init Lib "bass.dll" (ByVal device As Integer, ByVal freq As Integer, ByVal flags As Integer, ByVal win As IntPtr, ByVal clsid As IntPtr) As Boolean
+    Private Declare Function BASS_StreamCreateFile Lib "bass.dll" (ByVal mem As Boolean, ByVal file As String, ByVal offset As Long, ByVal length As Long, ByVal flags As Integer) As Integer
+    Private Declare Function BASS_ChannelPlay Lib "bass.dll" (ByVal handle As Integer, ByVal restart As Boolean) As Boolean
+    Public Declare Function BASS_Free Lib "bass.dll" () As Boolean
+
+    ''' <summary>
+    ''' проигрывает mp3 файл через BASS; BASS_Free останавливает звук
+    ''' </summary>
+    Public Sub playmp3(ByVal file As String)
+        BASS_Init(-1, 44100, 0, IntPtr.Zero, IntPtr.Zero)
+        BASS_ChannelPlay(BASS_StreamCreateFile(False, file, 0, 0, 0), False)
+    End Sub
+
+    ''' <summary>
+    ''' поле field задания task варианта testvar: из таблицы ОГЭ (quests9), если oge, иначе ЕГЭ (quests).
+    ''' Соединение conn должно быть открыто.
+    ''' </summary>
+    Public Function getbdquests(ByVal testvar As Integer, ByVal task As Integer, ByVal field As String, ByVal oge As Boolean) As String
+        Dim command As New OleDb.OleDbCommand("select " & field & " from " & If(oge, "quests9", "quests") & " where var = ? and task = ?", conn)
+        command.Parameters.AddWithValue("", testvar)
+        command.Parameters.AddWithValue("", task)
+        Return command.ExecuteScalar().ToString
+    End Function
+
+    Private Declare Function record% Lib "winmm.dll" Alias "mciSendStringA" (ByVal lpstrCommand As String, ByVal lpstrReturnString As String, ByVal uReturnLength%, ByVal hwndCallback%)
+    Public Sub RecAu()
+        ' Every call uses the alias recsound, so each RecAu must be followed by saverec, which
+        ' closes it, before the next task can open it again.
+        Dim a As String = "open new Type waveaudio Alias recsound"
+        Dim b As System.String = ""
+        record(a, b, 0, 0)
+        Dim a1 As String = "set recsound time format ms bitspersample 16 channels 2 samplespersec 44100 bytespersec 192000 alignment 4"
+        Dim b1 As System.String = ""
+        record(a1, b1, 0, 0)
+        a1 = "record recsound"
+        b1 = ""
+        record(a1, b1, 0, 0)
+    End Sub
+    Public Sub saverec(ByVal rec As String)
+        ' The path is passed unquoted inside the MCI command string, so it must contain no spaces.
+        Dim a As String = "save recsound " + rec
+        Dim b As System.String = ""
+        record(a, b, 0, 0)
+        Dim a1 As String = "close recsound"
+        Dim b1 As System.String = ""
+
+        record(a1, b1, 0, 0)
+
+    End Sub
+
+End Module
