@@ -1,5 +1,6 @@
 Imports System.IO
 Imports System.Reflection
+Imports System.Runtime.ExceptionServices
 Imports System.Threading
 Imports System.Windows.Forms
 Imports NUnit.Framework
@@ -10,6 +11,11 @@ Imports ObsaTix
 <TestFixture, Apartment(ApartmentState.STA)>
 Public Class ProgramTests
     Private Shared ReadOnly Forms As ObsaTix.My.MyProject.MyForms = ObsaTix.My.MyProject.Forms
+
+    <OneTimeSetUp>
+    Public Sub FailOnErrorsInHandlers()
+        AddHandler Application.ThreadException, Sub(sender, e) ExceptionDispatchInfo.Capture(e.Exception).Throw()
+    End Sub
 
     <SetUp>
     Public Sub StartInTheProgramsFolder()
@@ -22,6 +28,7 @@ Public Class ProgramTests
         Forms.Form3 = Nothing
         Forms.Form4 = Nothing
         Forms.Form1 = Nothing
+        conn.Close()
         If Directory.Exists("rec") Then Directory.Delete("rec", True)
     End Sub
 
