@@ -126,9 +126,10 @@ Public Class Form2
     End Sub
 
     Private Sub Form2_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles MyBase.FormClosing
-        ' Form closing to return to the main menu
+        ' Form closing to return to the main menu; a recording still open mid-answer is closed unsaved
         Me.Hide()
         Form1.Show()
+        record("close recsound", "", 0, 0)
     End Sub
 
     Private Sub CheckBox2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox2.CheckedChanged

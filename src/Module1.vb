@@ -32,10 +32,10 @@ Module Module1
         Return command.ExecuteScalar().ToString
     End Function
 
-    Private Declare Function record% Lib "winmm.dll" Alias "mciSendStringA" (ByVal lpstrCommand As String, ByVal lpstrReturnString As String, ByVal uReturnLength%, ByVal hwndCallback%)
+    Public Declare Function record% Lib "winmm.dll" Alias "mciSendStringA" (ByVal lpstrCommand As String, ByVal lpstrReturnString As String, ByVal uReturnLength%, ByVal hwndCallback%)
     Public Sub RecAu()
-        ' Every call uses the alias recsound, so each RecAu must be followed by saverec, which
-        ' closes it, before the next task can open it again.
+        ' Every call uses the alias recsound, so each RecAu must be followed by saverec, or by the
+        ' closing of the test form, which close it before the next task can open it again.
         Dim a As String = "open new Type waveaudio Alias recsound"
         Dim b As System.String = ""
         record(a, b, 0, 0)
