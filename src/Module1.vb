@@ -35,26 +35,15 @@ Module Module1
     Public Declare Function record% Lib "winmm.dll" Alias "mciSendStringA" (ByVal lpstrCommand As String, ByVal lpstrReturnString As String, ByVal uReturnLength%, ByVal hwndCallback%)
     Public Sub RecAu()
         ' Every call uses the alias recsound, so each RecAu must be followed by saverec, or by the
-        ' closing of the test form, which close it before the next task can open it again.
-        Dim a As String = "open new Type waveaudio Alias recsound"
-        Dim b As System.String = ""
-        record(a, b, 0, 0)
-        Dim a1 As String = "set recsound time format ms bitspersample 16 channels 2 samplespersec 44100 bytespersec 192000 alignment 4"
-        Dim b1 As System.String = ""
-        record(a1, b1, 0, 0)
-        a1 = "record recsound"
-        b1 = ""
-        record(a1, b1, 0, 0)
+        ' closing of the test form, both of which close it before the next task can open it again.
+        record("open new Type waveaudio Alias recsound", "", 0, 0)
+        record("set recsound time format ms bitspersample 16 channels 2 samplespersec 44100 bytespersec 192000 alignment 4", "", 0, 0)
+        record("record recsound", "", 0, 0)
     End Sub
     Public Sub saverec(ByVal rec As String)
         ' The path is passed unquoted inside the MCI command string, so it must contain no spaces.
-        Dim a As String = "save recsound " + rec
-        Dim b As System.String = ""
-        record(a, b, 0, 0)
-        Dim a1 As String = "close recsound"
-        Dim b1 As System.String = ""
-
-        record(a1, b1, 0, 0)
+        record("save recsound " + rec, "", 0, 0)
+        record("close recsound", "", 0, 0)
 
     End Sub
 
